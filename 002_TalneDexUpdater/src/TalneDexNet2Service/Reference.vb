@@ -62,4 +62,30 @@ Namespace TalneDexNet2Service
          System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults:=true)>  _
         Function DetermineSoftwareUpdate(ByVal ClientVersion As String, ByVal ClientLanguage As String, ByRef UpdatedVersion As String, ByRef UpdateLanguage As String, ByRef UpdatedVersionURL As String, ByRef ReleaseDate As Date, ByRef UpdateType As Integer) As Boolean
     End Interface
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")>  _
+    Partial Public Class TalneDexNet2ServiceSoapClient
+        Inherits System.ServiceModel.ClientBase(Of TalneDexNet2ServiceSoap)
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Function AuthenticateUser(ByVal mail As String, ByVal PW As String, ByVal Culture As String, ByVal sz As String, ByRef MSG As String) As CreationState
+            Return MyBase.Channel.AuthenticateUser(mail, PW, Culture, sz, MSG)
+        End Function
+        
+        Public Function PWReminder(ByVal mail As String, ByVal sz As String) As Boolean
+            Return MyBase.Channel.PWReminder(mail, sz)
+        End Function
+        
+        Public Sub SetPreferences102(ByVal mail As String, ByVal PW As String, ByVal interval As Integer, ByVal StartTime As String, ByVal EndTime As String, ByVal analizeProcesses As Boolean, ByVal CheckEnabled As Boolean, ByVal OnSunday As Boolean, ByVal OnMonday As Boolean, ByVal OnTuesday As Boolean, ByVal OnWednsday As Boolean, ByVal OnThursday As Boolean, ByVal OnFriday As Boolean, ByVal OnSaturday As Boolean, ByVal SendInterval As Integer)
+            MyBase.Channel.SetPreferences102(mail, PW, interval, StartTime, EndTime, analizeProcesses, CheckEnabled, OnSunday, OnMonday, OnTuesday, OnWednsday, OnThursday, OnFriday, OnSaturday, SendInterval)
+        End Sub
+        
+        Public Function DetermineSoftwareUpdate(ByVal ClientVersion As String, ByVal ClientLanguage As String, ByRef UpdatedVersion As String, ByRef UpdateLanguage As String, ByRef UpdatedVersionURL As String, ByRef ReleaseDate As Date, ByRef UpdateType As Integer) As Boolean
+            Return MyBase.Channel.DetermineSoftwareUpdate(ClientVersion, ClientLanguage, UpdatedVersion, UpdateLanguage, UpdatedVersionURL, ReleaseDate, UpdateType)
+        End Function
+    End Class
 End Namespace
