@@ -246,7 +246,7 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
 
     Private Function TalneDexLocation() As String
         CurrentDir = (New FileInfo(Application.ExecutablePath)).DirectoryName
-        Return CurrentDir & "\" & "talnedex.exe"
+        Return CurrentDir & "\" & "TalneDex.exe"
     End Function
 
     Private Sub ExecuteTalneDex()
