@@ -29,6 +29,7 @@ Public Class UpdaterTests
     Private Sub RunUpdater(ByVal ParamArray Args As String())
         Dim Info As New ProcessStartInfo("mono", """" & Path.Combine(Folder, "TalneDexUpdater.exe") & """ " & String.Join(" ", Args)) With {.UseShellExecute = False}
         Info.EnvironmentVariables("MONO_IOMAP") = "all"
+        Info.EnvironmentVariables("MONO_PATH") = Folder 'as the README's start does, so the TalneDex it starts finds its DLLs
         Using Updater As Process = Process.Start(Info)
             Assert.True(Updater.WaitForExit(60000), "the updater did not close")
         End Using
