@@ -19,7 +19,7 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
     Public Function GetShortPathName(ByVal strPath As String) _
     As String
         Dim intRtnVal As Integer
-        Dim strShortPath As New StringBuilder
+        Dim strShortPath As New StringBuilder(256)
         intRtnVal = GetShortPathName(strPath, strShortPath, 256)
         Return strShortPath.ToString
     End Function
@@ -27,7 +27,7 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
     Public Function GetLongPathName(ByVal strPath As String) _
    As String
         Dim intRtnVal As Integer
-        Dim strLongPath As New StringBuilder
+        Dim strLongPath As New StringBuilder(256)
         intRtnVal = GetLongPathName(strPath, strLongPath, 256)
         Return strLongPath.ToString
     End Function
@@ -101,6 +101,8 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
                     End If
                 Catch ex As Exception
                     ExecuteTalneDex()
+                Finally
+                    client.Abort()
                 End Try
 
             End If
@@ -139,7 +141,7 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
         Dim FileURL As String = Nothing
         Dim client As System.Net.WebClient = New System.Net.WebClient()
         FileURL = UpdateURL
-        Dim NewFile As String = CurrentDir & "\" & AvailableVersion & ".NewVersion"
+        Dim NewFile As String = CurrentDir & "\" & Path.GetFileName(AvailableVersion.Replace("\", "/")) & ".NewVersion"
         Try
             client.DownloadFile(FileURL, NewFile)
         Catch ex As Exception
@@ -192,6 +194,9 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
             Return True
         Catch ex As Exception
             UpdateLog = "/UpdateFailed"
+            If Not File.Exists(TalneDexLocation) AndAlso File.Exists(CurrentDir & "\Runtime\" & "TalneDex_" & LocalVersion & ".exe") Then
+                File.Move(CurrentDir & "\Runtime\" & "TalneDex_" & LocalVersion & ".exe", TalneDexLocation)
+            End If
             Return False
         End Try
 
@@ -236,7 +241,9 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
 
     Private Function ExectueSetupEXE(NewFile As String) As Boolean
         Try
-            Process.Start(NewFile & " /quite")
+            File.Delete(NewFile & ".exe")
+            File.Move(NewFile, NewFile & ".exe")
+            Process.Start(NewFile & ".exe", "/quite")
             Return True
         Catch ex As Exception
             Return False

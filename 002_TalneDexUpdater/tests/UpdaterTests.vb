@@ -35,8 +35,8 @@ Public Class UpdaterTests
         End Using
     End Sub
 
-    ' The arguments of the TalneDex.exe of this folder that was started, which is then ended; Nothing when none runs.
-    Private Function StartedTalneDex(Optional ByVal Seconds As Integer = 20) As String
+    ' The arguments of the TalneDex.exe (or other Program) of this folder that was started, which is then ended; Nothing when none runs.
+    Private Function StartedTalneDex(Optional ByVal Seconds As Integer = 20, Optional ByVal Program As String = "TalneDex.exe") As String
         Dim Until As Date = Now.AddSeconds(Seconds)
         Do
             For Each Proc As String In Directory.GetDirectories("/proc").Where(Function(d) Path.GetFileName(d).All(AddressOf Char.IsDigit))
@@ -46,7 +46,7 @@ Public Class UpdaterTests
                 Catch ex As IOException
                     Continue For
                 End Try
-                Dim At As Integer = Array.FindIndex(Command, Function(a) a.StartsWith(Folder) AndAlso a.EndsWith("TalneDex.exe"))
+                Dim At As Integer = Array.FindIndex(Command, Function(a) a.StartsWith(Folder) AndAlso a.EndsWith(Program))
                 If At >= 0 Then
                     Process.GetProcessById(CInt(Path.GetFileName(Proc))).Kill()
                     Return String.Join(" ", Command.Skip(At + 1)).Trim()
@@ -81,6 +81,18 @@ Public Class UpdaterTests
         Assert.Equal(File.ReadAllBytes(Offered), File.ReadAllBytes(Exe))
         Assert.Equal(Old, File.ReadAllBytes(Backup))
         Assert.Equal("earlier backup", File.ReadAllText(Directory.GetFiles(Path.GetDirectoryName(Backup)).Single(Function(f) f.StartsWith(Backup & "."))))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateByASetupExeRunsItQuietlyInsteadOfTalneDex()
+        Dim Offered As String = Path.Combine(Folder, "offered", "Setup.exe")
+        Directory.CreateDirectory(Path.GetDirectoryName(Offered))
+        File.Copy(Exe, Offered)
+        Stub.Start("8733", "9.9.9", "3", Offered)
+        RunUpdater()
+        Stub.WaitFor("GET Setup.exe: served")
+        Assert.Equal("/quite", StartedTalneDex(20, "9.9.9.NewVersion.exe"))
+        Assert.Null(StartedTalneDex(3))
     End Sub
 
     <Fact>
