@@ -53,8 +53,10 @@ namespace NetFwTypeLib {
     public interface INetFwAuthorizedApplications : System.Collections.IEnumerable {
         
         /// <summary>
-        /// DispId 2 is kept as in the type library, not numbered from 1.
+        /// DispId 2 is kept as in the type library, not numbered from 1; the gap stands for Count.
         /// </summary>
+        void _VtblGap1_1();
+
         [DispId(2)]
         void Add([In()] [MarshalAs(UnmanagedType.Interface)] INetFwAuthorizedApplication app);
         
@@ -95,6 +97,8 @@ namespace NetFwTypeLib {
             set;
         }
         
+        void _VtblGap1_2();
+
         /// <summary>
         /// Protocol and Port together identify an open port; Remove needs both.
         /// </summary>
@@ -128,6 +132,8 @@ namespace NetFwTypeLib {
             set;
         }
         
+        void _VtblGap2_2();
+
         /// <summary>
         /// Enabled defaults are left to the COM object when this property is not set.
         /// </summary>
@@ -151,6 +157,8 @@ namespace NetFwTypeLib {
     [Guid("C0E9D7FA-E07E-430A-B19A-090CE82D92E2")]
     public interface INetFwOpenPorts : System.Collections.IEnumerable {
         
+        void _VtblGap1_1();
+
         [DispId(2)]
         void Add([In()] [MarshalAs(UnmanagedType.Interface)] INetFwOpenPort Port);
         
@@ -176,6 +184,8 @@ namespace NetFwTypeLib {
     [Guid("174A0DDA-E9F9-449D-993B-21AB667CA456")]
     public interface INetFwProfile {
         
+        void _VtblGap1_11();
+
         [DispId(8)]
         INetFwOpenPorts GloballyOpenPorts {
             [return: MarshalAs(UnmanagedType.Interface)]
@@ -183,6 +193,8 @@ namespace NetFwTypeLib {
             get;
         }
         
+        void _VtblGap2_1();
+
         [DispId(10)]
         INetFwAuthorizedApplications AuthorizedApplications {
             [return: MarshalAs(UnmanagedType.Interface)]

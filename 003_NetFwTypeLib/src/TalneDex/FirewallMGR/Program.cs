@@ -118,6 +118,7 @@ namespace TalneDex.FirewallMGR
             RegistryKey myLM = Registry.LocalMachine;
             myLM = myLM.OpenSubKey("SOFTWARE\\Company Directory\\AppDir");
             object installDir = myLM.GetValue("InstallDir");
+            myLM.Close();
 
             // Plain concatenation, so InstallDir must end with a path separator; for example
             // "C:\App\" gives "C:\App\RVP.exe". If the key is absent, OpenSubKey returns null and
