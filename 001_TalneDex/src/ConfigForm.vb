@@ -68,9 +68,11 @@ Public Class ConfigForm
                 Case CreationState.OperationFailed
                     MsgBox("Unable to register the provided email", MsgBoxStyle.Exclamation)
                     LogEvent("Unable to register with email " & txtEmail.Text, 6, EventLogEntryType.Error)
+                    net.Abort()
                     Exit Sub
                 Case CreationState.PasswordIncorrect
                     MsgBox("Incorrect password", MsgBoxStyle.Exclamation)
+                    net.Abort()
                     Exit Sub
                 Case CreationState.UserCreatedSuccesfully
                     LogEvent("User " & txtEmail.Text & " created successfully", 17, EventLogEntryType.Information)
@@ -81,6 +83,7 @@ Public Class ConfigForm
         Catch ex As Exception
             MsgBox("Unable to connect to server", MsgBoxStyle.Exclamation)
             LogEvent("Unable to store preferences: " & ex.Message, 20, EventLogEntryType.Error)
+            net.Abort()
             Exit Sub
         End Try
         Try
@@ -134,6 +137,7 @@ Public Class ConfigForm
                 LogEvent("Unable to update server config: " & ex.Message, 20, EventLogEntryType.Error)
             End Try
         End If
+        net.Abort()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
@@ -211,6 +215,8 @@ Public Class ConfigForm
                 End If
             Catch ex As Exception
                 MsgBox("Unable to send a password reminder due to a network problem" & vbNewLine & "Try again later", MsgBoxStyle.Critical, "Password reminder")
+            Finally
+                net.Abort()
             End Try
         Else
             Me.lblError.Text = "Email address is invalid"
