@@ -183,23 +183,23 @@ Public Class ConfigForm
         Me.Panel1.Location = New System.Drawing.Point(192, 134)
         Me.Panel1.Visible = True
         Me.LinkLabel1.Visible = False
-        Me.LinkLabel1.TabStop = 0
-        Me.cmbStart.TabStop = 1
-        Me.cmbEnd.TabStop = 1
-        Me.chkProcesses.TabStop = 1
-        Me.cmbReportInterval.TabStop = 1
-        Me.chkSunday.TabStop = 1
-        Me.chkMonday.TabStop = 1
-        Me.chkTuesday.TabStop = 1
-        Me.chkWednsday.TabStop = 1
-        Me.chkThursday.TabStop = 1
-        Me.chkFriday.TabStop = 1
-        Me.chkSaturday.TabStop = 1
+        Me.LinkLabel1.TabStop = False
+        Me.cmbStart.TabStop = True
+        Me.cmbEnd.TabStop = True
+        Me.chkProcesses.TabStop = True
+        Me.cmbReportInterval.TabStop = True
+        Me.chkSunday.TabStop = True
+        Me.chkMonday.TabStop = True
+        Me.chkTuesday.TabStop = True
+        Me.chkWednsday.TabStop = True
+        Me.chkThursday.TabStop = True
+        Me.chkFriday.TabStop = True
+        Me.chkSaturday.TabStop = True
         ExtendedSettingsClicked = True
         Me.txtEmail.Focus()
     End Sub
 
-    Private Sub chkNewUser_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkExistingUser.CheckedChanged
+    Private Sub chkExistingUser_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkExistingUser.CheckedChanged
         Me.lnkForgotPW.Visible = Me.chkExistingUser.Checked
     End Sub
 
