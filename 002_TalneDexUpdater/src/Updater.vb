@@ -18,17 +18,15 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
 
     Public Function GetShortPathName(ByVal strPath As String) _
     As String
-        Dim intRtnVal As Integer
         Dim strShortPath As New StringBuilder(256)
-        intRtnVal = GetShortPathName(strPath, strShortPath, 256)
+        GetShortPathName(strPath, strShortPath, 256)
         Return strShortPath.ToString
     End Function
 
     Public Function GetLongPathName(ByVal strPath As String) _
    As String
-        Dim intRtnVal As Integer
         Dim strLongPath As New StringBuilder(256)
-        intRtnVal = GetLongPathName(strPath, strLongPath, 256)
+        GetLongPathName(strPath, strLongPath, 256)
         Return strLongPath.ToString
     End Function
 
@@ -70,11 +68,7 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
                 Dim ReleaseDate As DateTime = Now()
                 Dim UpdateType As Integer = 0
 
-                Dim ClientTalneDexVersion As String
-
-
                 Try
-                    ClientTalneDexVersion = CurrentTalneDexVersion()
                     If client.DetermineSoftwareUpdate(CurrentTalneDexVersion, "EN", UpdatedVersion, UpdatedLanguage, UpdatedVersionURL, ReleaseDate, UpdateType) Then
                         If DownloadNewVersion(UpdatedVersionURL, UpdateType, UpdatedVersion) Then
                             Select Case UpdateType
@@ -138,12 +132,10 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
     End Function
 
     Private Function DownloadNewVersion(UpdateURL As String, FileType As Integer, AvailableVersion As String) As Boolean
-        Dim FileURL As String = Nothing
         Dim client As System.Net.WebClient = New System.Net.WebClient()
-        FileURL = UpdateURL
         Dim NewFile As String = CurrentDir & "\" & Path.GetFileName(AvailableVersion.Replace("\", "/")) & ".NewVersion"
         Try
-            client.DownloadFile(FileURL, NewFile)
+            client.DownloadFile(UpdateURL, NewFile)
         Catch ex As Exception
             UpdateLog = "/UpdateFailed"
             Return False
@@ -156,11 +148,11 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
 
             Case 2
                 ''PW
-                Return ExectueSetupPackage(NewFile)
+                Return ExecuteSetupPackage(NewFile)
 
             Case 3
                 'Setup.exe
-                Return ExectueSetupEXE(NewFile)
+                Return ExecuteSetupEXE(NewFile)
         End Select
     End Function
 
@@ -203,7 +195,7 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
     End Function
 
 
-    Private Function ExectueSetupPackage(NewFile As String) As Boolean
+    Private Function ExecuteSetupPackage(NewFile As String) As Boolean
         Try
             Dim newFileInfo As IO.FileInfo
             newFileInfo = New FileInfo(NewFile)
@@ -239,7 +231,7 @@ StringBuilder, ByVal intBufferSize As Integer) As Integer
 
     End Function
 
-    Private Function ExectueSetupEXE(NewFile As String) As Boolean
+    Private Function ExecuteSetupEXE(NewFile As String) As Boolean
         Try
             File.Delete(NewFile & ".exe")
             File.Move(NewFile, NewFile & ".exe")
