@@ -59,8 +59,6 @@ namespace TalneDex.FirewallMGR
 
         private void openFirewall(string AssemblyName)
         {
-            string applicationPath = AssemblyName;
-
             // Refreshes fwProfile on every call, so changes go to whatever profile is current at
             // that moment.
             setProfile();
@@ -69,7 +67,7 @@ namespace TalneDex.FirewallMGR
             INetFwAuthorizedApplications auApps = fwProfile.AuthorizedApplications;
             INetFwAuthorizedApplication auApp = (INetFwAuthorizedApplication)getInstance("INetAuthApp");
             auApp.Name = "TalneDex";
-            auApp.ProcessImageFileName = applicationPath;
+            auApp.ProcessImageFileName = AssemblyName;
             auApps.Add(auApp);
             auApps = null;
 
